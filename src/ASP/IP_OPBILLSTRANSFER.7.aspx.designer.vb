@@ -10,16 +10,6 @@ Namespace ASP
     Partial Public Class ip_opbillstransfer_aspx
         Inherits Global.IP_OPBillsTransfer
 
-        '''<summary>
-        '''rptAdv control.
-        '''</summary>
-        Protected WithEvents rptAdv As Global.System.Web.UI.WebControls.Repeater
-
-        '''<summary>
-        '''hidDecimalcount control.
-        '''</summary>
-        Protected WithEvents hidDecimalcount As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
         Public Sub __DataBind__control253(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim Container As RepeaterItem = CType(target.BindingContainer, RepeaterItem)

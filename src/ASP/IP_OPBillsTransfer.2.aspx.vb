@@ -2,8 +2,8 @@ Imports System.Web
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
 Imports System.Web.UI.HtmlControls
-Imports DatamateFx40.Mediware.CAS.Core
-Imports DatamateFx40.Mediware.CAS.Domain
+Imports Cylaza.Mediware.CAS.Core
+Imports Cylaza.Mediware.CAS.Domain
 Imports System.Globalization
 Imports System.Data.SqlClient
 Imports System.Math
@@ -13,6 +13,342 @@ Imports System.Web.Configuration
 Namespace ASP
 Partial Public Class ip_opbillstransfer_aspx
     Inherits Global.IP_OPBillsTransfer
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control102() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBmcDoCode"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control102
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control102(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("bmc_do_code"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control103() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBdnRefund"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control103
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control103(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BDN_REFUND"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control104() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdPkCode"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control104
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control104(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("PK_CODE"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control105() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBmcPatient"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control105
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control105(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BMC_PATIENT"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control106() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBmcCaCr"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control106
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control106(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BMC_CACR"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control107() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBdcTaxCode"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control107
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control107(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BDC_TAXCODE"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control108() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdBdnTaxPer"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control108
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control108(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BDN_TAXPER"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control109() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdDdnTaxAmount"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control109
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control109(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BDN_TOTTAX"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control110() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:5%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control110
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control110(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(IIf(CDbl(hidDecimalcount.Value) = 3, String.Format("{0:f3}", Container.DataItem("PDN_QTY")), String.Format("{0:f2}", Container.DataItem("PDN_QTY"))), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control111() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdPdnQty"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control111
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control111(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("PDN_QTY"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control112() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:8%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control112
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control112(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(IIf(CDbl(hidDecimalcount.Value) = 3, String.Format("{0:f3}", Container.DataItem("PDN_RATE")), String.Format("{0:f2}", Container.DataItem("PDN_RATE"))), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control113() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdPdnRate"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control113
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control113(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("PDN_RATE"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control114() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:6%;text-align:right"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control114
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control114(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(String.Format("{0:f2}", Container.DataItem("BMN_DISPER")), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control115() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdDisper"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control115
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control115(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BMN_DISPER"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control116() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:8%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control116
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control116(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(IIf(CDbl(hidDecimalcount.Value) = 3, String.Format("{0:f3}", Container.DataItem("BMN_DISAMT")), String.Format("{0:f2}", Container.DataItem("BMN_DISAMT"))), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control117() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdDisAmnt"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control117
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control117(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("BMN_DISAMT"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control118() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:8%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control118
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control118(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(IIf(CDbl(hidDecimalcount.Value) = 3, String.Format("{0:f3}", Container.DataItem("net")), String.Format("{0:f2}", Container.DataItem("net"))), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control119() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdNet"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control119
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control119(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("net"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control120() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:8%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control120
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBind__control120(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        Container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(String.Format("{0:f2}", Container.DataItem("RPN_COPAYMENTPER")), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control121() As HiddenField
+        Dim __ctrl As HiddenField = New HiddenField()
+        __ctrl.TemplateControl = Me
+        __ctrl.ID = "hdCoPayPer"
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control121
+        Return __ctrl
+    End Function
+
+    Public Sub __DataBinding__control121(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Container As RepeaterItem
+        Dim dataBindingExpressionBuilderTarget As HiddenField = CType(sender, HiddenField)
+        Container = CType(dataBindingExpressionBuilderTarget.BindingContainer, RepeaterItem)
+        dataBindingExpressionBuilderTarget.Value = Convert.ToString(Container.DataItem("RPN_COPAYMENTPER"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Private Function __BuildControl__control122() As DataBoundLiteralControl
+        Dim __ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        __ctrl.TemplateControl = Me
+        __ctrl.SetStaticString(0, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td style=""width:8%;text-align: right;"">" & vbCrLf & "                                                        ")
+        __ctrl.SetStaticString(1, vbCrLf & "                                                        ")
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control122
+        Return __ctrl
+    End Function
 
     ''' <summary>
     ''' Fills the copay cell, rounded to two or three decimals by the page setting. The value comes

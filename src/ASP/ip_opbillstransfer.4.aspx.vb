@@ -264,6 +264,9 @@ Partial Public Class ip_opbillstransfer_aspx
         ' Culture is set before any control is created, so controls built below see the request
         ' culture.
         InitializeCulture()
+        ' EnableEventValidation="false" of the page directive: the page's script posts its hidden
+        ' buttons back with the argument 'click'.
+        __ctrl.EnableEventValidation = False
         Dim headCtrl As HtmlHead
         Dim formCtrl As HtmlForm
         Dim parser As IParserAccessor = __ctrl

@@ -8,6 +8,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Partial Public Class ip_opbillstransfer_aspx
         Inherits Global.IP_OPBillsTransfer
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' This class builds the control tree for ~/IP/OPBillsTransfer.aspx on top of
