@@ -723,7 +723,6 @@ Public Class IP_OPBillsTransfer
                     _IPAdvanceDto.Opc_cardno = CType(rptAdv.Items(i).FindControl("hdopc_cardno"), HtmlInputHidden).Value
                     _IPAdvanceDto.opc_cardname = CType(rptAdv.Items(i).FindControl("hdopc_cardname"), HtmlInputHidden).Value
                     _IPAdvanceDto.opc_cardappcode = CType(rptAdv.Items(i).FindControl("hdopc_cardappcode"), HtmlInputHidden).Value
-                    _IPAdvanceDto.opd_expdate = CType(rptAdv.Items(i).FindControl("hdopd_expdate"), HtmlInputHidden).Value
 
                     If CType(rptAdv.Items(i).FindControl("hdopd_expdate"), HtmlInputHidden).Value <> "" Then
                         _IPAdvanceDto.opd_expdate = CType(rptAdv.Items(i).FindControl("hdopd_expdate"), HtmlInputHidden).Value

@@ -1,4 +1,5 @@
 Imports System.Configuration
+Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 Namespace Cylaza.Mediware.CAS.Domain
@@ -31,6 +32,34 @@ Namespace Cylaza.Mediware.CAS.Domain
                 AddParameters(command, parameters)
                 Return command.ExecuteScalar()
             End Using
+        End Function
+
+        Public Shared Sub Execute(ByVal command As SqliteCommand, ByVal sql As String, ByVal ParamArray parameters() As Object)
+            command.CommandText = sql
+            AddParameters(command, parameters)
+            command.ExecuteNonQuery()
+        End Sub
+
+        ''' <summary>
+        ''' Writes a row of table: the given pairs, then each value of the DTO (its lists aside) in
+        ''' the column of the property's name. Returns the new row's id.
+        ''' </summary>
+        Public Shared Function Insert(ByVal command As SqliteCommand, ByVal table As String, ByVal dto As Object, ByVal ParamArray pairs() As Object) As Long
+            Dim values As New List(Of Object)(pairs)
+            For Each member As PropertyInfo In dto.GetType().GetProperties()
+                If Not member.PropertyType.IsGenericType Then
+                    values.Add(member.Name)
+                    values.Add(member.GetValue(dto, Nothing))
+                End If
+            Next
+            Dim columns As New List(Of String)
+            For i As Integer = 0 To values.Count - 2 Step 2
+                columns.Add(CStr(values(i)))
+                values(i) = "@" & columns(columns.Count - 1)
+            Next
+            Execute(command, "INSERT INTO " & table & " (" & String.Join(", ", columns) & ") VALUES (" & String.Join(", ", columns.ConvertAll(Function(column) "@" & column)) & ")", values.ToArray())
+            command.CommandText = "SELECT last_insert_rowid()"
+            Return CLng(command.ExecuteScalar())
         End Function
 
         Public Shared Sub AddParameters(ByVal command As SqliteCommand, ByVal parameters() As Object)

@@ -1,4 +1,5 @@
 Imports Cylaza.Mediware.CAS.Core
+Imports Mono.Data.Sqlite
 
 Namespace Cylaza.Mediware.CAS.Domain
 
@@ -169,8 +170,53 @@ Namespace Cylaza.Mediware.CAS.Domain
                 ORDER BY AR_SLNO", "@ptNo", ptNo)
         End Function
 
+        ''' <summary>
+        ''' Moves the marked OP bills, advances and receipts onto the admission in one transaction:
+        ''' each lab and pharmacy bill becomes an IP bill with its lines (recording taxRequired) and
+        ''' the OP bill is marked transferred with the IP bill's serial number; each advance is
+        ''' recorded against the IP number; each receipt is marked transferred with the codes given;
+        ''' visits, when not empty, moves the pending requests of those visits. On any failure
+        ''' nothing is written and the result is False.
+        ''' </summary>
         Public Function SaveOpBillTransfer(ByVal labBills As List(Of billMastDto), ByVal pharmacyBills As List(Of OPBillTransferDto), ByVal advances As List(Of IPAdvanceDTO), ByVal receipts As List(Of ReceiptDTO), ByVal ipNo As String, ByVal taxRequired As String, ByVal visits As String) As Boolean
-            Throw New NotImplementedException()
+            Using connection As SqliteConnection = DataAccess.OpenConnection(), command As SqliteCommand = connection.CreateCommand()
+                command.Transaction = connection.BeginTransaction()
+                Try
+                    For Each bill As billMastDto In labBills
+                        Dim ipSlNo As Long = DataAccess.Insert(command, "IPBILLMAST", bill, "BMC_TAXREQ", taxRequired)
+                        For Each line As billdetlDto In bill.billDetlList
+                            DataAccess.Insert(command, "IPBILLDETL", line, "IBM_SLNO", ipSlNo)
+                        Next
+                        DataAccess.Execute(command, "UPDATE BILLMAST SET BMC_TRANSFER = 'Y', BMC_CONVSLNO = @ipSlNo WHERE BMC_SLNO = @slNo", "@ipSlNo", ipSlNo, "@slNo", bill.BMC_SLNO)
+                    Next
+                    For Each bill As OPBillTransferDto In pharmacyBills
+                        Dim ipSlNo As Long = DataAccess.Insert(command, "IPPBILLMAST", bill, "BMC_TAXREQ", taxRequired)
+                        For Each line As pbilldetlDto In bill.pbilldetlDtoList
+                            DataAccess.Insert(command, "IPPBILLDETL", line, "IBM_SLNO", ipSlNo)
+                        Next
+                        DataAccess.Execute(command, "UPDATE PBILLMAST SET BMC_TRANSFER = 'Y', BMC_CONVSLNO = @ipSlNo WHERE BMC_SLNO = @slNo", "@ipSlNo", ipSlNo, "@slNo", bill.BMC_SLNO)
+                    Next
+                    For Each advance As IPAdvanceDTO In advances
+                        DataAccess.Insert(command, "IPADVANCE", advance)
+                        DataAccess.Execute(command, "UPDATE OPADVANCE SET ARC_TRANSFER = 'Y', IP_NO = @ipNo WHERE AR_SLNO = @slNo", "@ipNo", advance.IPNO, "@slNo", advance.SLNO)
+                    Next
+                    ' The page hands on the IP number as Vsc_SlNo, the room category as Pd_Code and the bed as Sw_Code.
+                    For Each receipt As ReceiptDTO In receipts
+                        DataAccess.Execute(command, "UPDATE RECEIPTMAST SET RPC_TRANSFER = 'Y', IP_NO = @ipNo, RC_CODE = @rcCode, BD_CODE = @bdCode WHERE RPC_SLNO = @slNo", "@ipNo", receipt.Vsc_SlNo, "@rcCode", receipt.Pd_Code, "@bdCode", receipt.Sw_Code, "@slNo", receipt.Rpc_SlNo)
+                    Next
+                    If visits <> "" Then
+                        Dim parameters As New List(Of Object)({"@ipNo", ipNo})
+                        Dim visitList As String = DataAccess.VisitParameters(visits, parameters)
+                        DataAccess.Execute(command, "UPDATE PENDINGREQUEST SET IP_NO = @ipNo WHERE VSC_SLNO IN (" & visitList & ") AND IP_NO IS NULL", parameters.ToArray())
+                    End If
+                    command.Transaction.Commit()
+                    Return True
+                Catch ex As Exception
+                    command.Transaction.Rollback()
+                    Call New GenFunction().AddToLogFile("Method : SaveOpBillTransfer , Exception: " & ex.Message, ex, "", "")
+                    Return False
+                End Try
+            End Using
         End Function
 
     End Class
