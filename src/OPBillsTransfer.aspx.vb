@@ -335,7 +335,7 @@ Public Class IP_OPBillsTransfer
         dt = _ipAdmissionBLL.GetPharmacyBillDetlOpTransfer(hidSlno.Value)
         rptPharmBottom.DataSource = dt
         rptPharmBottom.DataBind()
-        _genFun.RunScript(Me, "$('#tab1').click();ApplyClassPharm();", False)
+        _genFun.RunScript(Me, "$('#tab2').click();ApplyClassPharm();", False)
     End Sub
 
     Protected Sub btnConsulationDetail_Click(sender As Object, e As EventArgs) Handles btnConsulationDetail.Click
