@@ -55,9 +55,9 @@ Namespace Cylaza.Mediware.CAS.Domain
             Dim columns As New List(Of String)
             For i As Integer = 0 To values.Count - 2 Step 2
                 columns.Add(CStr(values(i)))
-                values(i) = "@" & columns(columns.Count - 1)
+                values(i) = "@" & values(i)
             Next
-            Execute(command, "INSERT INTO " & table & " (" & String.Join(", ", columns) & ") VALUES (" & String.Join(", ", columns.ConvertAll(Function(column) "@" & column)) & ")", values.ToArray())
+            Execute(command, "INSERT INTO " & table & " (" & String.Join(", ", columns) & ") VALUES (@" & String.Join(", @", columns) & ")", values.ToArray())
             command.CommandText = "SELECT last_insert_rowid()"
             Return CLng(command.ExecuteScalar())
         End Function
