@@ -24,12 +24,16 @@ Public Class BrowserTests
         Return browser.FindElement(By.CssSelector(css))
     End Function
 
-    ''' <summary>Waits up to ten seconds for the condition.</summary>
+    ''' <summary>Waits up to ten seconds for the condition; an element that a partial update replaced meanwhile counts as not yet.</summary>
     Private Sub WaitUntil(ByVal condition As Func(Of Boolean))
         Dim deadline As Date = Date.Now.AddSeconds(10)
-        While Not condition() AndAlso Date.Now < deadline
+        Do
+            Try
+                If condition() Then Return
+            Catch ex As StaleElementReferenceException
+            End Try
             Threading.Thread.Sleep(100)
-        End While
+        Loop While Date.Now < deadline
     End Sub
 
     Private Sub WaitForText(ByVal css As String, ByVal expected As String)
