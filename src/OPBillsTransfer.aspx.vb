@@ -182,7 +182,7 @@ Public Class IP_OPBillsTransfer
             'blocked patient check
             dt = _ipAdmissionBLL.CheckBlockedPatient(Ptno)
             If dt.Rows.Count > 0 Then
-                _genFunc.RunScript(Me, "ShowError('Warning','" & dt.Rows(0)("reason").ToString & "')", True)
+                _genFunc.RunScript(Me, "ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(dt.Rows(0)("reason").ToString) & "')", True)
                 txtPatientID.Focus()
                 Exit Sub
             End If
@@ -688,7 +688,7 @@ Public Class IP_OPBillsTransfer
                     If CType(rptAdv.Items(i).FindControl("hdAdvARC_CHEQDATE"), HtmlInputHidden).Value <> "" Then
                         Dim advChqdate As Date
                         _genFun.ConvertToDate(CType(rptAdv.Items(i).FindControl("hdAdvARC_CHEQDATE"), HtmlInputHidden).Value, advChqdate, "dd/MM/yyyy")
-                        _IPAdvanceDto.CheqDate = CType(rptAdv.Items(i).FindControl("hdAdvARC_CHEQDATE"), HtmlInputHidden).Value
+                        _IPAdvanceDto.CheqDate = advChqdate
                     Else
                         _IPAdvanceDto.CheqDate = Date.MinValue
                     End If
@@ -779,6 +779,7 @@ Public Class IP_OPBillsTransfer
 
         Catch ex As Exception
             _genFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFunc.RunScript(Me, "ShowError('Error','Data cannot be saved');", True)
         End Try
     End Sub
 

@@ -53,7 +53,7 @@ Public Class PageClient
 
     ''' <summary>The messages that the server hands to ShowError, as "Kind: text".</summary>
     Public Function Messages() As List(Of String)
-        Return Regex.Matches(Html, "ShowError\('(\w+)', ?'([^']*)'").Select(Function(m) m.Groups(1).Value & ": " & m.Groups(2).Value).ToList()
+        Return Regex.Matches(Html, "ShowError\('(\w+)', ?'([^']*)'").Select(Function(m) m.Groups(1).Value & ": " & Regex.Unescape(m.Groups(2).Value)).ToList()
     End Function
 
     ''' <summary>The text of the grid's table, from its opening tag to its end.</summary>

@@ -68,7 +68,7 @@ Public Class SearchTests
             INSERT INTO IPADMISSION (IP_NO, PT_NO, IPD_DATE, IPD_DISCHARGE) VALUES ('IP2', 'P2', '2026-01-01', '2026-01-05');
             INSERT INTO IPADMISSION (IP_NO, PT_NO, IPD_DATE) VALUES ('IP3', 'P3', date('now')), ('IP4', 'P4', date('now'));
             INSERT INTO DEATHREGISTER (PT_NO) VALUES ('P3');
-            INSERT INTO BLOCKEDPATIENT (PT_NO, REASON) VALUES ('P4', 'Unpaid dues from an earlier stay');")
+            INSERT INTO BLOCKEDPATIENT (PT_NO, REASON) VALUES ('P4', 'Unpaid dues from the patient''s earlier stay');")
         page.Search("P9")
         Assert.Equal({"Warning: No such patient number is available"}, page.Messages())
         page.Search("P2")
@@ -76,7 +76,7 @@ Public Class SearchTests
         page.Search("P3")
         Assert.Equal({"Warning: Already entered in death register cannot enter"}, page.Messages())
         page.Search("P4")
-        Assert.Equal({"Warning: Unpaid dues from an earlier stay"}, page.Messages())
+        Assert.Equal({"Warning: Unpaid dues from the patient's earlier stay"}, page.Messages())
         Assert.DoesNotContain("<td", page.Grid("tblLabTop"))
     End Sub
 

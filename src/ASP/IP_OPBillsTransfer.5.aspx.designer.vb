@@ -31,7 +31,7 @@ Partial Public Class ip_opbillstransfer_aspx
     Private Function __BuildControl__control189() As DataBoundLiteralControl
         Dim literal As DataBoundLiteralControl = New DataBoundLiteralControl(3, 2)
         literal.TemplateControl = Me
-        literal.SetStaticString(0, vbCrLf & "                                            <body>" & vbCrLf & "                                                    <td style=""width: 2%;"">" & vbCrLf & "                                                        ")
+        literal.SetStaticString(0, vbCrLf & "                                            <body>" & vbCrLf & "                                                <tr>" & vbCrLf & "                                                    <td style=""width: 2%;"">" & vbCrLf & "                                                        ")
         literal.SetStaticString(1, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td width=""10%"" style=""white-space: normal;"">" & vbCrLf & "                                                        ")
         literal.SetStaticString(2, vbCrLf & "                                                         ")
         AddHandler literal.DataBinding, AddressOf __DataBind__control189

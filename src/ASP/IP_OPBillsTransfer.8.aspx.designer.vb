@@ -82,7 +82,7 @@ Partial Public Class ip_opbillstransfer_aspx
     Private Function __BuildControl__control267() As System.Web.UI.DataBoundLiteralControl
         Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(12, 11)
         ctrl.TemplateControl = Me
-        ctrl.SetStaticString(0, vbCrLf & "                                            <body>" & vbCrLf & "                                                    <td style=""width: 2%;"">" & vbCrLf & "                                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            <body>" & vbCrLf & "                                                <tr>" & vbCrLf & "                                                    <td style=""width: 2%;"">" & vbCrLf & "                                                        ")
         ctrl.SetStaticString(1, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td width=""15%"" style=""white-space: normal;"">" & vbCrLf & "                                                        ")
         ctrl.SetStaticString(2, "                                                         " & vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td width=""5%"" align=""right"">" & vbCrLf & "                                                        ")
         ctrl.SetStaticString(3, vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td width=""10%"" align=""right"">" & vbCrLf & "                                                        ")
