@@ -52,7 +52,6 @@ Public Class IP_OPBillsTransfer
     Dim visitDt As New DataTable
     Dim _ipAdmissionBLL As New Cylaza.Mediware.CAS.Domain.IPAdmissionBLL
     Dim _BillBLL As New Cylaza.Mediware.CAS.Domain.BillingBLL
-    Dim _genFunc As New GenFunction
     Dim Ptno As String = ""
     Dim PtName As String = ""
     Dim ipno As String = ""
@@ -72,7 +71,7 @@ Public Class IP_OPBillsTransfer
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         _genFun.CheckSession()
         _genFun.RunScript(Me, "Tabsetting();", False)
-        _genFunc.RunScript(Me, "$('#Loading').css('display', 'none');", True)
+        _genFun.RunScript(Me, "$('#Loading').css('display', 'none');", True)
         _genFun.RunScript(Me, " setPageNation();ApplyClass();", False)
         Dim _HospitalSettings As New Cylaza.Mediware.CAS.Core.HospitalSettingsDto
         Dim dbHospital As New HospitalDto
@@ -130,7 +129,7 @@ Public Class IP_OPBillsTransfer
 
             PtName = _ipAdmissionBLL.GetPatientName(Ptno)
             If PtName = "" Then
-                _genFunc.RunScript(Me, "ShowError('Warning','No such patient number is available')", True)
+                _genFun.RunScript(Me, "ShowError('Warning','No such patient number is available')", True)
                 txtPatientID.Focus()
                 txtname.InnerText = ""
                 txtsex.InnerText = ""
@@ -142,7 +141,7 @@ Public Class IP_OPBillsTransfer
             hdnIpno.Value = ipno.ToString
 
             If ipno = "N" Then
-                _genFunc.RunScript(Me, "ShowError('Warning','Patient not admitted')", True)
+                _genFun.RunScript(Me, "ShowError('Warning','Patient not admitted')", True)
                 txtPatientID.Focus()
                 txtname.InnerText = ""
                 txtsex.InnerText = ""
@@ -171,7 +170,7 @@ Public Class IP_OPBillsTransfer
             'death register check
             Count = _ipAdmissionBLL.RmBlockCheckDeath(Ptno)
             If Count > 0 Then
-                _genFunc.RunScript(Me, "ShowError('Warning','Already entered in death register cannot enter')", True)
+                _genFun.RunScript(Me, "ShowError('Warning','Already entered in death register cannot enter')", True)
                 txtPatientID.Focus()
                 txtname.InnerText = ""
                 txtsex.InnerText = ""
@@ -182,7 +181,7 @@ Public Class IP_OPBillsTransfer
             'blocked patient check
             dt = _ipAdmissionBLL.CheckBlockedPatient(Ptno)
             If dt.Rows.Count > 0 Then
-                _genFunc.RunScript(Me, "ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(dt.Rows(0)("reason").ToString) & "')", True)
+                _genFun.RunScript(Me, "ShowError('Warning','" & HttpUtility.JavaScriptStringEncode(dt.Rows(0)("reason").ToString) & "')", True)
                 txtPatientID.Focus()
                 Exit Sub
             End If
@@ -197,7 +196,7 @@ Public Class IP_OPBillsTransfer
                 'check the due patient
                 Due = _ipAdmissionBLL.CheckPharmacyDuePatient(Ptno, Session("HoCode").ToString)
                 If Due <> "0" Then
-                    _genFunc.RunScript(Me, "ShowError('Warning','This patient already having a due of " & Due & "' )", True)
+                    _genFun.RunScript(Me, "ShowError('Warning','This patient already having a due of " & Due & "' )", True)
                 End If
 
             End If
@@ -217,7 +216,7 @@ Public Class IP_OPBillsTransfer
                 End If
                 txtage.InnerText = dt.Rows(0)("age").ToString
             Else
-                _genFunc.RunScript(Me, "ShowError('Warning','Data not found')", True)
+                _genFun.RunScript(Me, "ShowError('Warning','Data not found')", True)
                 txtPatientID.Focus()
                 txtname.InnerText = ""
                 txtsex.InnerText = ""
@@ -294,7 +293,7 @@ Public Class IP_OPBillsTransfer
             _genFun.RunScript(Me, "setPageNation();", False)
 
         Catch ex As Exception
-            _genFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
@@ -318,7 +317,7 @@ Public Class IP_OPBillsTransfer
                 btnChangeInsurance_Click(sender, e)
             End If
         Catch ex As Exception
-            _genFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
@@ -755,7 +754,7 @@ Public Class IP_OPBillsTransfer
 
             If CheckedCount > 0 Then
                 If _ipAdmissionBLL.SaveOpBillTransfer(_billMastList, _OpBillList, _AdvanceDTOList, _receiptDTOList, hdnIpno.Value, hdnTaxRqd.Value, If(chkAllReq.Checked, hdnVisitNumbers.Value, "")) Then
-                    _genFunc.RunScript(Me, "ShowError('Info','Data transferred successfully');", True)
+                    _genFun.RunScript(Me, "ShowError('Info','Data transferred successfully');", True)
                     LoadData()
                     _genFun.CheckSession()
                     _genFun.RunScript(Me, "Tabsetting();", False)
@@ -765,21 +764,21 @@ Public Class IP_OPBillsTransfer
                     txtsex.InnerText = ""
                     txtage.InnerText = ""
                 Else
-                    _genFunc.RunScript(Me, "ShowError('Error','Data cannot be saved');", True)
+                    _genFun.RunScript(Me, "ShowError('Error','Data cannot be saved');", True)
                     _genFun.CheckSession()
                     _genFun.RunScript(Me, "Tabsetting();", False)
                     _genFun.RunScript(Me, "setPageNation();", False)
                 End If
             Else
-                _genFunc.RunScript(Me, "ShowError('Warning','Please select atleast one row');", True)
+                _genFun.RunScript(Me, "ShowError('Warning','Please select atleast one row');", True)
                 _genFun.CheckSession()
                 _genFun.RunScript(Me, "Tabsetting();", False)
                 _genFun.RunScript(Me, "setPageNation();", False)
             End If
 
         Catch ex As Exception
-            _genFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
-            _genFunc.RunScript(Me, "ShowError('Error','Data cannot be saved');", True)
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.RunScript(Me, "ShowError('Error','Data cannot be saved');", True)
         End Try
     End Sub
 
