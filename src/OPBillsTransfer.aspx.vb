@@ -62,10 +62,6 @@ Public Class IP_OPBillsTransfer
     Dim PhBillSlNo As String = ""
     Dim admDate As Date
     Dim bmcSlNo As String = ""
-    Dim InsSlno As String = ""
-    Dim ScCode As String = ""
-    Dim BedCode As String = ""
-    Dim RcCode As String = ""
     Dim CheckedCount As Integer = 0
     Dim decimalCount As Decimal
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -73,20 +69,14 @@ Public Class IP_OPBillsTransfer
         _genFun.RunScript(Me, "Tabsetting();", False)
         _genFun.RunScript(Me, "$('#Loading').css('display', 'none');", True)
         _genFun.RunScript(Me, " setPageNation();ApplyClass();", False)
-        Dim _HospitalSettings As New Cylaza.Mediware.CAS.Core.HospitalSettingsDto
-        Dim dbHospital As New HospitalDto
         Dim hospitalBLL As New HospitalBLL
         Dim criteria As New Criteria
-        Dim _SettingsBLL As New SettingsBLL
-        _HospitalSettings = _SettingsBLL.GetHospitalSettings
-        Dim _hospitalDto As New HospitalDto
-        _hospitalDto = hospitalBLL.Retrieve(criteria)(0)
+        Dim _hospitalDto As HospitalDto = hospitalBLL.Retrieve(criteria)(0)
         decimalCount = Convert.ToDecimal(_hospitalDto.HospitalDecimal)
         hidDecimalcount.Value = decimalCount
         If Not IsPostBack Then
             Dim _PharmacyBLL As New PharmacyBLL
-            Dim dtHsptl As New DataTable
-            dtHsptl = _PharmacyBLL.GetHospital(Session("HoCode"))
+            Dim dtHsptl As DataTable = _PharmacyBLL.GetHospital(Session("HoCode"))
             If dtHsptl.Rows.Count > 0 Then
                 hdnIPTaxMode.Value = dtHsptl.Rows(0)("MHC_PHTAXCALCINPATIENTMODE").ToString()
                 hdnNillTaxCode.Value = dtHsptl.Rows(0)("MHC_NILTXCODE").ToString()
@@ -120,12 +110,12 @@ Public Class IP_OPBillsTransfer
     Protected Sub btnPatientSearch_Click(sender As Object, e As EventArgs) Handles btnPatientSearch.Click
         Try
 
-            Ptno = txtPatientID.Value.ToString
+            Ptno = txtPatientID.Value
             'to convert pt number
             Dim _PatientBLL As New PatientBLL
             Ptno = _PatientBLL.PatientNumberConvert(Ptno.Trim)
             txtPatientID.Value = Ptno
-            hdnPatNo.Value = Ptno.ToString
+            hdnPatNo.Value = Ptno
 
             PtName = _ipAdmissionBLL.GetPatientName(Ptno)
             If PtName = "" Then
@@ -138,7 +128,7 @@ Public Class IP_OPBillsTransfer
             End If
 
             ipno = _BillBLL.CheckPatientAdmittedStatus(Ptno)
-            hdnIpno.Value = ipno.ToString
+            hdnIpno.Value = ipno
 
             If ipno = "N" Then
                 _genFun.RunScript(Me, "ShowError('Warning','Patient not admitted')", True)
@@ -153,9 +143,7 @@ Public Class IP_OPBillsTransfer
             dt = _ipAdmissionBLL.GetOPTransferData(ipno)
             If dt.Rows.Count > 0 Then
 
-                Dim IPAdate As String = ""
-                IPAdate = dt.Rows(0)("IPD_DATE").ToString
-                _genFun.ConvertToDate(IPAdate, admDate, "dd/MM/yyyy")
+                _genFun.ConvertToDate(dt.Rows(0)("IPD_DATE").ToString, admDate, "dd/MM/yyyy")
                 hdBedCode.Value = dt.Rows(0)("bd_code").ToString
                 hdScCode.Value = dt.Rows(0)("sc_code").ToString
                 hdRcCode.Value = dt.Rows(0)("rc_code").ToString
@@ -188,8 +176,7 @@ Public Class IP_OPBillsTransfer
 
             'Due alert
             Dim _OPBillBLL As New OPBillBLL
-            Dim DueAlert As String
-            DueAlert = _OPBillBLL.DueAlertParameter
+            Dim DueAlert As String = _OPBillBLL.DueAlertParameter
 
             If DueAlert = "Y" Then
 
@@ -242,7 +229,7 @@ Public Class IP_OPBillsTransfer
             Else
                 VisitNumbers = VisitNumbers & "'"
             End If
-            hdnVisitNumbers.Value = VisitNumbers.ToString
+            hdnVisitNumbers.Value = VisitNumbers
             hdOpInsSlno.Value = insSno
 
             'to bind lab bill data on page load
@@ -253,7 +240,6 @@ Public Class IP_OPBillsTransfer
                 LabBillSlNo = dt.Rows(0)("BMC_SLNO").ToString
             End If
 
-            dt = Nothing
             dt = _ipAdmissionBLL.GetLabBillDetlOpTransfer(LabBillSlNo)
             rptLabbottom.DataSource = dt
             rptLabbottom.DataBind()
@@ -266,7 +252,6 @@ Public Class IP_OPBillsTransfer
                 PhBillSlNo = dt.Rows(0)("BMC_SLNO").ToString
             End If
 
-            dt = Nothing
             dt = _ipAdmissionBLL.GetPharmacyBillDetlOpTransfer(PhBillSlNo)
             rptPharmBottom.DataSource = dt
             rptPharmBottom.DataBind()
@@ -279,7 +264,6 @@ Public Class IP_OPBillsTransfer
             If dt.Rows.Count > 0 Then
                 Pd_Code = dt.Rows(0)("Rpc_Slno").ToString
             End If
-            dt = Nothing
             dt = _ipAdmissionBLL.GetConsultationDetlOpTransfer(Pd_Code)
             rptBotConsulation.DataSource = dt
             rptBotConsulation.DataBind()
@@ -289,7 +273,6 @@ Public Class IP_OPBillsTransfer
             rptAdv.DataSource = dt
             rptAdv.DataBind()
 
-            dt = Nothing
             _genFun.RunScript(Me, "setPageNation();", False)
 
         Catch ex As Exception
@@ -322,7 +305,6 @@ Public Class IP_OPBillsTransfer
     End Sub
 
     Protected Sub btnLabDetail_Click(sender As Object, e As EventArgs) Handles btnLabDetail.Click
-        dt = Nothing
         dt = _ipAdmissionBLL.GetLabBillDetlOpTransfer(hidSlno.Value)
         rptLabbottom.DataSource = dt
         rptLabbottom.DataBind()
@@ -330,7 +312,6 @@ Public Class IP_OPBillsTransfer
     End Sub
 
     Protected Sub btnPharmDetail_Click(sender As Object, e As EventArgs) Handles btnPharmDetail.Click
-        dt = Nothing
         dt = _ipAdmissionBLL.GetPharmacyBillDetlOpTransfer(hidSlno.Value)
         rptPharmBottom.DataSource = dt
         rptPharmBottom.DataBind()
@@ -338,7 +319,6 @@ Public Class IP_OPBillsTransfer
     End Sub
 
     Protected Sub btnConsulationDetail_Click(sender As Object, e As EventArgs) Handles btnConsulationDetail.Click
-        dt = Nothing
         dt = _ipAdmissionBLL.GetConsultationDetlOpTransfer(hidSlno.Value)
         rptBotConsulation.DataSource = dt
         rptBotConsulation.DataBind()
@@ -351,9 +331,7 @@ Public Class IP_OPBillsTransfer
             Dim _AdvanceDTOList As New List(Of IPAdvanceDTO)
             Dim _receiptDTOList As New List(Of ReceiptDTO)
             Dim _billMastList As New List(Of billMastDto)
-            Dim dtBilldetl As New DataTable
-            Dim dtPharm As New DataTable
-            Dim dtADV As New DataTable
+            Dim dtPharm As DataTable
 
             For i As Integer = 0 To rptLabTop.Items.Count - 1
                 If CType(rptLabTop.Items(i).FindControl("cbRptLabTopMark"), CheckBox).Checked Then
@@ -488,8 +466,6 @@ Public Class IP_OPBillsTransfer
                             _billDetlDto.BDN_ACTUAL = dt.Rows(ii)("BDN_ACTUAL").ToString
                             _billDetlDto.BDN_REFUNDAMT = dt.Rows(ii)("BDN_REFUNDAMT").ToString
                             If dt.Rows(ii)("BMD_COLL").ToString <> "" Then
-                                Dim bdmd_coll As Date
-                                _genFun.ConvertToDate(dt.Rows(ii)("BMD_COLL").ToString, bdmd_coll, "dd/MM/yyyy hh:mm:ss tt")
                                 _billDetlDto.BMD_COLL = dt.Rows(ii)("BMD_COLL")
                             End If
                             _billDetlDto.BMC_DO_CODE = dt.Rows(ii)("BMC_DO_CODE").ToString
@@ -539,8 +515,6 @@ Public Class IP_OPBillsTransfer
                     _OPBillTransferDto.BMN_DISPER = CType(rptPharmTop.Items(i).FindControl("hdPharmTopBMN_DISPER"), HtmlInputHidden).Value
                     _OPBillTransferDto.OU_CODE = CType(rptPharmTop.Items(i).FindControl("hdPharmTopOU_CODE"), HtmlInputHidden).Value
                     _OPBillTransferDto.BD_CODE = hdBedCode.Value
-                    Dim PharmaDate As Date
-                    _genFun.ConvertToDate(CType(rptPharmTop.Items(i).FindControl("hdPharmTopBMD_DATE"), HtmlInputHidden).Value, PharmaDate, "dd/MM/yyyy")
                     _OPBillTransferDto.BMD_DATE = System.DateTime.Now
                     _OPBillTransferDto.BM_NO = CType(rptPharmTop.Items(i).FindControl("hdPharmTopBM_NO"), HtmlInputHidden).Value
                     _OPBillTransferDto.BMC_SLNO = CType(rptPharmTop.Items(i).FindControl("hdPharmTopBMC_SLNO"), HtmlInputHidden).Value
@@ -622,8 +596,6 @@ Public Class IP_OPBillsTransfer
                                 _pharmacyDetlDto.ITD_EXPDATE = dtPharm.Rows(j)("ITD_EXPDATE")
                             End If
                             If Not IsDBNull(dtPharm.Rows(j)("ITD_DOCDT")) Then
-                                Dim itdocdate As Date
-                                _genFun.ConvertToDate(dtPharm.Rows(j)("ITD_DOCDT").ToString, itdocdate, "dd/MM/yyyy hh:mm:ss tt")
                                 _pharmacyDetlDto.ITD_DOCDT = dtPharm.Rows(j)("ITD_DOCDT")
                             End If
                             _pharmacyDetlDto.ITN_PRATE = dtPharm.Rows(j)("ITN_PRATE").ToString
