@@ -159,9 +159,8 @@ Namespace ASP
             Me.WriteUTF8ResourceString(__w, 349, 277, True)
             parameterContainer.Controls(6).RenderControl(__w)
             Me.WriteUTF8ResourceString(__w, 626, 3408, True)
-            ' The button's ClientID carries the content placeholder's naming prefix. It is written
-            ' into the selector so that jQuery finds the rendered element and not the bare server
-            ' ID.
+            ' The button's ClientID, the id it renders with, is written into the selector so that
+            ' jQuery finds the rendered element.
             __w.Write(btnPatientSearch.ClientID)
             ' This literal starts with "')" to close the quote opened at the end of the previous
             ' slice. It ends with "__doPostBack('" so that the next ClientID lands inside the
